@@ -39,14 +39,14 @@ Public Class Form1
             '// Check if purchase\cashout selected
             If rbPurchaseCash.Checked Then
                 .TxnType = "P"
-                ' Decimal.Parse uses the current culture and throws on empty or non-numeric text,
-                ' so DoTransaction is not reached.
-                .AmtPurchase = Decimal.Parse(txtAmtPurchase.Text)
-                .AmtCash = Decimal.Parse(txtAmtCashout.Text)
+                ' Decimal.Parse reads a dot as the decimal point whatever the culture, and throws on
+                ' empty or non-numeric text, so DoTransaction is not reached.
+                .AmtPurchase = Decimal.Parse(txtAmtPurchase.Text, System.Globalization.CultureInfo.InvariantCulture)
+                .AmtCash = Decimal.Parse(txtAmtCashout.Text, System.Globalization.CultureInfo.InvariantCulture)
             Else
                 '// Refund selected
                 .TxnType = "R"
-                .AmtPurchase = Decimal.Parse(txtAmtRefund.Text)
+                .AmtPurchase = Decimal.Parse(txtAmtRefund.Text, System.Globalization.CultureInfo.InvariantCulture)
             End If
 
             '// do transaction

@@ -60,6 +60,18 @@ Public Class Form1Tests
             Assert.Equal("FALSE", Find(Of TextBox)(form, "txtRespSuccess").Text)
             Assert.Equal(Color.Red, Find(Of TextBox)(form, "txtRespSuccess").BackColor)
             Assert.NotEqual("00", Find(Of TextBox)(form, "txtRespCode").Text)
+
+            Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
+            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+            Try
+                Find(Of TextBox)(form, "txtAmtPurchase").Text = "1.08"
+                Find(Of TextBox)(form, "txtAmtCashout").Text = "0.50"
+                Find(Of Button)(form, "btnDoTxn").PerformClick()
+                Assert.Equal(1.08D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
+                Assert.Equal(0.5D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtCash)
+            Finally
+                System.Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
         End Using
     End Sub
 
@@ -73,6 +85,15 @@ Public Class Form1Tests
             Assert.Equal("00", Find(Of TextBox)(form, "txtRespCode").Text)
             Assert.Contains("REFUND 2.00", Find(Of TextBox)(form, "txtReceipts").Text)
             Assert.DoesNotContain("1.08", Find(Of TextBox)(form, "txtReceipts").Text)
+
+            Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
+            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+            Try
+                Find(Of Button)(form, "btnDoTxn").PerformClick()
+                Assert.Equal(2D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
+            Finally
+                System.Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
         End Using
     End Sub
 
