@@ -10,6 +10,16 @@ Public Class Form1Tests
         Return form
     End Function
 
+    Private Shared Sub ClickDoTxnIn(ByVal form As Form1, ByVal cultureName As String)
+        Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo(cultureName)
+        Try
+            Find(Of Button)(form, "btnDoTxn").PerformClick()
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StartsWithPurchaseCashoutAndItsAmounts()
         Using form = Shown()
@@ -61,17 +71,11 @@ Public Class Form1Tests
             Assert.Equal(Color.Red, Find(Of TextBox)(form, "txtRespSuccess").BackColor)
             Assert.NotEqual("00", Find(Of TextBox)(form, "txtRespCode").Text)
 
-            Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
-            Try
-                Find(Of TextBox)(form, "txtAmtPurchase").Text = "1.08"
-                Find(Of TextBox)(form, "txtAmtCashout").Text = "0.50"
-                Find(Of Button)(form, "btnDoTxn").PerformClick()
-                Assert.Equal(1.08D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
-                Assert.Equal(0.5D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtCash)
-            Finally
-                System.Threading.Thread.CurrentThread.CurrentCulture = culture
-            End Try
+            Find(Of TextBox)(form, "txtAmtPurchase").Text = "1.08"
+            Find(Of TextBox)(form, "txtAmtCashout").Text = "0.50"
+            ClickDoTxnIn(form, "de-DE")
+            Assert.Equal(1.08D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
+            Assert.Equal(0.5D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtCash)
         End Using
     End Sub
 
@@ -86,14 +90,8 @@ Public Class Form1Tests
             Assert.Contains("REFUND 2.00", Find(Of TextBox)(form, "txtReceipts").Text)
             Assert.DoesNotContain("1.08", Find(Of TextBox)(form, "txtReceipts").Text)
 
-            Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
-            System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
-            Try
-                Find(Of Button)(form, "btnDoTxn").PerformClick()
-                Assert.Equal(2D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
-            Finally
-                System.Threading.Thread.CurrentThread.CurrentCulture = culture
-            End Try
+            ClickDoTxnIn(form, "de-DE")
+            Assert.Equal(2D, Find(Of AxCSDEFTLib.AxCsdEft)(form, "axCsdEft").AmtPurchase)
         End Using
     End Sub
 
