@@ -62,34 +62,32 @@ Public Class Form1
             Exit Sub
         End If
 
-        ' A multiline TextBox breaks lines only on CrLf, not on a bare Lf.
-        Dim receiptNewLine As String = ControlChars.CrLf
-
+        ' Each line ends in CrLf, as a multiline TextBox breaks lines only on CrLf, not on a bare Lf.
         '// Now get the type of receipt and print it to the textbox
         Select Case e.receiptType
             ' Only type "R" reads the receipt text from the control; the other types append only a
             ' heading.
             Case "R"
                 '// normal receipt
-                txtReceipts.Text += axCsdEft.Receipt & receiptNewLine
+                txtReceipts.Text += axCsdEft.Receipt & ControlChars.CrLf
             Case "C"
                 '// Customer receipt
-                txtReceipts.Text += "Customer Receipt" & receiptNewLine
+                txtReceipts.Text += "Customer Receipt" & ControlChars.CrLf
             Case "M"
                 '// Merchant receipt
-                txtReceipts.Text += "Merchant Receipt" & receiptNewLine
+                txtReceipts.Text += "Merchant Receipt" & ControlChars.CrLf
             Case "S"
                 '// Settlement receipt
-                txtReceipts.Text += "Settlement Receipt" & receiptNewLine
+                txtReceipts.Text += "Settlement Receipt" & ControlChars.CrLf
             Case "L"
                 '// Logon receipt
-                txtReceipts.Text += "Logon Receipt" & receiptNewLine
+                txtReceipts.Text += "Logon Receipt" & ControlChars.CrLf
             Case "A"
                 '// Audit receipt
-                txtReceipts.Text += "Audit Receipt" & receiptNewLine
+                txtReceipts.Text += "Audit Receipt" & ControlChars.CrLf
             Case Else
                 '// Display erroneous value
-                txtReceipts.Text += "Unknown Receipt" & receiptNewLine
+                txtReceipts.Text += "Unknown Receipt" & ControlChars.CrLf
         End Select
     End Sub
 
